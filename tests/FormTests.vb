@@ -1,0 +1,65 @@
+' The jobs of Form1, clicked through the real forms under Xvfb.
+Public Class FormTests
+
+    Private Shared Sub Pump(ByVal done As Func(Of Boolean))
+        Dim deadline = Now.AddSeconds(10)
+        Do Until done() OrElse Now > deadline
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+    End Sub
+
+    <Fact>
+    Public Sub StartOpensForm1AndExitEndsTheProgram()
+        Dim main As New Thread(Sub() Global.WindowsApplication1.My.MyApplication.Main(New String() {}))
+        main.SetApartmentState(ApartmentState.STA)
+        main.Start()
+        Pump(Function() Application.OpenForms.OfType(Of Form1)().Any())
+        Dim form = Application.OpenForms.OfType(Of Form1)().Single()
+        Assert.Equal("Click a button", form.Invoke(Function() form.Label1.Text))
+        form.Invoke(Sub() form.Button4.PerformClick())
+        Assert.True(main.Join(20000))
+    End Sub
+
+    <Fact>
+    Public Sub StartTimeShowsTheClockAtEveryTick()
+        Using form As New Form1
+            form.Show()
+            Dim before = Now
+            form.Button1.PerformClick()
+            Pump(Function() form.Label1.Text <> "Click a button")
+            Dim shown = form.Label1.Text
+            Assert.Contains(shown, {Format(before, "yyyy-MM-dd hh:mm:ss"), Format(Now, "yyyy-MM-dd hh:mm:ss")})
+            Pump(Function() form.Label1.Text <> shown)
+            Assert.NotEqual(shown, form.Label1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StopTimeStopsTheClock()
+        Using form As New Form1
+            form.Show()
+            form.Button1.PerformClick()
+            Pump(Function() form.Label1.Text <> "Click a button")
+            form.Button2.PerformClick()
+            Dim later = Now.AddSeconds(1.5)
+            Pump(Function() Now > later)
+            Assert.Equal("Click a button", form.Label1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OpenNewWindowOpensAnotherForm2EachClick()
+        Using form As New Form1
+            form.Show()
+            Dim already = Application.OpenForms.OfType(Of Form2)().ToList()
+            form.Button3.PerformClick()
+            form.Button3.PerformClick()
+            Dim opened = Application.OpenForms.OfType(Of Form2)().Except(already).ToList()
+            Assert.Equal(2, opened.Count)
+            Assert.All(opened, Sub(window) Assert.True(window.Visible))
+            opened.ForEach(Sub(window) window.Close())
+        End Using
+    End Sub
+
+End Class
