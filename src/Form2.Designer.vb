@@ -32,7 +32,7 @@ Partial Class Form2
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(318, 140)
         Me.Button1.TabIndex = 0
-        Me.Button1.Text = "Are you sure you want to exit?"
+        Me.Button1.Text = "Close this window"
         Me.Button1.UseVisualStyleBackColor = True
         '
         'Form2

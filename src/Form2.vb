@@ -5,7 +5,6 @@ Public Class Form2
     End Sub
 
     Private Sub Button1_MouseEnter(ByVal sender As System.Object, ByVal e As EventArgs) Handles Button1.MouseEnter
-        ' The designer text is this same question, so it shows until the mouse first leaves.
         Button1.Text = "Are you sure you want to exit?"
     End Sub
 

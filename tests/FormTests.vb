@@ -1,4 +1,4 @@
-' The jobs of Form1, clicked through the real forms under Xvfb.
+' The jobs of Form1 and Form2, clicked through the real forms under Xvfb.
 Public Class FormTests
 
     Private Shared Sub Pump(ByVal done As Func(Of Boolean))
@@ -60,6 +60,31 @@ Public Class FormTests
             Assert.All(opened, Sub(window) Assert.True(window.Visible))
             opened.ForEach(Sub(window) window.Close())
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Form2AsksWhileTheMouseIsOnItsButtonAndCloses()
+        Using form As New Form1
+            form.Show()
+            form.Button3.PerformClick()
+            Dim window = Application.OpenForms.OfType(Of Form2)().Last()
+            Assert.Equal("Close this window", window.Button1.Text)
+            MoveMouseOnto(window.Button1)
+            Pump(Function() window.Button1.Text <> "Close this window")
+            Assert.Equal("Are you sure you want to exit?", window.Button1.Text)
+            MoveMouseOnto(form.Button2)
+            Pump(Function() window.Button1.Text = "Close this window")
+            Assert.Equal("Close this window", window.Button1.Text)
+            window.Button1.PerformClick()
+            Assert.True(window.IsDisposed)
+            Assert.True(form.Visible)
+        End Using
+    End Sub
+
+    ' A real pointer move through the X server, as a user's mouse makes it.
+    Private Shared Sub MoveMouseOnto(ByVal target As Control)
+        Dim middle = target.PointToScreen(New Point(target.Width \ 2, target.Height \ 2))
+        Diagnostics.Process.Start("xdotool", "mousemove " & middle.X & " " & middle.Y).WaitForExit()
     End Sub
 
 End Class
