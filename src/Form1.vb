@@ -10,7 +10,7 @@ Public Class Form1
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
-        Label1.Text = (Format(Now(), "yyyy-MM-dd hh:mm:ss"))
+        Label1.Text = (Format(Now(), "yyyy-MM-dd HH:mm:ss"))
 
     End Sub
 

@@ -23,16 +23,25 @@ Public Class FormTests
 
     <Fact>
     Public Sub StartTimeShowsTheClockAtEveryTick()
-        Using form As New Form1
-            form.Show()
-            Dim before = Now
-            form.Button1.PerformClick()
-            Pump(Function() form.Label1.Text <> "Click a button")
-            Dim shown = form.Label1.Text
-            Assert.Contains(shown, {Format(before, "yyyy-MM-dd hh:mm:ss"), Format(Now, "yyyy-MM-dd hh:mm:ss")})
-            Pump(Function() form.Label1.Text <> shown)
-            Assert.NotEqual(shown, form.Label1.Text)
-        End Using
+        ' In a zone where it is now the afternoon, which a 12-hour clock shows as the morning.
+        Dim zone = Environment.GetEnvironmentVariable("TZ")
+        Environment.SetEnvironmentVariable("TZ", "Etc/GMT" & ((Date.UtcNow.Hour - 15 + 36) Mod 24 - 12).ToString("+0;-0"))
+        TimeZoneInfo.ClearCachedData()
+        Try
+            Using form As New Form1
+                form.Show()
+                Dim before = Now
+                form.Button1.PerformClick()
+                Pump(Function() form.Label1.Text <> "Click a button")
+                Dim shown = form.Label1.Text
+                Assert.Contains(shown, {Format(before, "yyyy-MM-dd HH:mm:ss"), Format(Now, "yyyy-MM-dd HH:mm:ss")})
+                Pump(Function() form.Label1.Text <> shown)
+                Assert.NotEqual(shown, form.Label1.Text)
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("TZ", zone)
+            TimeZoneInfo.ClearCachedData()
+        End Try
     End Sub
 
     <Fact>
