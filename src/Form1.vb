@@ -25,8 +25,6 @@ Public Class Form1
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim newForm2 As New Form2
         newForm2.Show()
-        ' The open window stays shown; each click opens another Form2.
-        newForm2 = Nothing
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
